@@ -1,0 +1,19 @@
+''' <summary>
+''' Module members are global, so forms can use these hint strings without the module name.
+''' </summary>
+Module Mod_Class_Xpire
+    Public Btn_Esc As String = "Esc = Close"
+    Public Btn_Esc_Back As String = "Esc = Close"
+    Public Btn_Esc_List As String = "Esc = Back To List"
+    Public Btn_Add_Modify_Save As String = "Tab = Next"
+    Public Btn_Save As String = "Ctrl+S = Save"
+    Public Btn_Modify_Save As String = "Ctrl+S = Modify & Save"
+    Public btn_prev_next As String = "PgUp | PgDn = Nav between list"
+    Public btn_alt_del As String = "Alt+D = Delete Record"
+    Public Btn_Add As String = "Alt+I = Add Record"
+    Public Btn_Modify As String = "Alt+M = Modify Record"
+    ''' <summary>
+    ''' One connection shared by the whole app; it stays Nothing until some code assigns it.
+    ''' </summary>
+    Public MyConnection As System.Data.SqlClient.SqlConnection
+End Module
