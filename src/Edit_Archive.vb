@@ -301,7 +301,7 @@ Public Class Edit_Archive
                         Dim b As Boolean = folder.CheckArchiveCode(txtArchiveCode.Text)
                         ' For example, base path "D:\Arsip", code "A01" and name "IMG1" give
                         ' "D:\Arsip\A01\IMG1.jpg".
-                        Dim NewPathImage As String = folder.GetPath() & "\" & txtArchiveCode.Text & "\" & filename & ".jpg"
+                        Dim NewPathImage As String = Path.Combine(folder.GetPath(), txtArchiveCode.Text, filename & ".jpg")
 
                         FileCopy(f, NewPathImage)
 

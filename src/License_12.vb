@@ -4,7 +4,7 @@ Imports System.Data.OleDb
 Imports Microsoft.Win32
 
 Public Class License_12
-    Dim str_license As String = ""
+    Friend str_license As String = ""
 
     Public Sub Trial_License()
         Dim cpu_id As String = ""

@@ -16,4 +16,20 @@ Module Mod_Class_Xpire
     ''' One connection shared by the whole app; it stays Nothing until some code assigns it.
     ''' </summary>
     Public MyConnection As System.Data.SqlClient.SqlConnection
+
+    ''' <summary>
+    ''' Shows a page, filling the main window's page host as its only control.
+    ''' </summary>
+    Public Sub gotoPage(ByVal page As UserControl)
+        page.Dock = DockStyle.Fill
+        menu_utama.PNLUtama.Controls.Clear()
+        menu_utama.PNLUtama.Controls.Add(page)
+    End Sub
+
+    ''' <summary>
+    ''' The main window's empty state: no page shown and no menu entry highlighted.
+    ''' </summary>
+    Public Sub gotoMain()
+        menu_utama.Kosongkan()
+    End Sub
 End Module

@@ -31,10 +31,10 @@ Public Class UC_License
 
     End Sub
 
-    Private Function DecryptString(ByVal sourceText As String) As String
+    Friend Shared Function DecryptString(ByVal sourceText As String) As String
         Dim Des As New System.Security.Cryptography.TripleDESCryptoServiceProvider
         Dim HashMD5 As New System.Security.Cryptography.MD5CryptoServiceProvider
-        Des.Key = HashMD5.ComputeHash((New System.Text.ASCIIEncoding).GetBytes("LICENSE_KEY_PLACEHOLDER"))
+        Des.Key = HashMD5.ComputeHash((New System.Text.ASCIIEncoding).GetBytes("<ENCRYPTION_KEY>"))
         Des.Mode = System.Security.Cryptography.CipherMode.ECB
         Dim byteBuff As Byte()
         byteBuff = Convert.FromBase64String(sourceText)
@@ -43,7 +43,7 @@ Public Class UC_License
 
     End Function
 
-    Function Get_License(ByVal iType As Int16, ByVal LIC As String) As String
+    Shared Function Get_License(ByVal iType As Int16, ByVal LIC As String) As String
         Try
             Dim tmp() As String
             tmp = LIC.Split("$")

@@ -67,7 +67,7 @@ Public Class c_entry
         Dim SqlInsert As String
         Dim _Result As String = ""
         Dim GetRoot As String = GetPath()  'Path Folder
-        Dim _location As String = GetRoot + "\" + ArchiveCode + "\" + ImageName + ".jpg"
+        Dim _location As String = System.IO.Path.Combine(GetRoot, ArchiveCode, ImageName + ".jpg")
         Try
             Koneksi()
             Dim _Modified As String = Format(Today, "MM/dd/yyy")
