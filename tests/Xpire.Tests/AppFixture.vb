@@ -1,0 +1,140 @@
+Imports System.Collections.Concurrent
+Imports System.Diagnostics
+Imports System.IO
+Imports System.Reflection
+Imports System.Threading
+
+''' <summary>
+''' The program as its users run it: the SQL Server stand-in on a free loopback port with an empty data
+''' folder, the program's connection setting pointed at it, and all forms on one UI thread, where a timer
+''' answers each message box and hands each expected dialog to the test.
+''' </summary>
+Public Class AppFixture
+    Implements IDisposable
+
+    Public ReadOnly Root As String
+    Public ReadOnly DataDir As String = Path.Combine(Path.GetTempPath(), "xpire-test-" & Guid.NewGuid().ToString("N"))
+    Public ReadOnly Messages As New List(Of String)
+    Private ReadOnly Answers As New Queue(Of DialogResult)
+    Private ReadOnly Expected As New Queue(Of KeyValuePair(Of Type, Action(Of Form)))
+    Private ReadOnly Handled As New HashSet(Of Form)
+    Private ReadOnly Work As New BlockingCollection(Of Action)
+    Private ReadOnly Server As Process
+    Private DialogTimer As System.Windows.Forms.Timer
+
+    Public Sub New()
+        Root = AppDomain.CurrentDomain.BaseDirectory
+        Do Until Directory.Exists(Path.Combine(Root, "stubs"))
+            Root = Path.GetDirectoryName(Root.TrimEnd(Path.DirectorySeparatorChar))
+        Loop
+        Dim dll As String = Directory.GetFiles(Path.Combine(Root, "stubs", "SqlServer", "bin"), "SqlServer.dll", SearchOption.AllDirectories).OrderByDescending(AddressOf File.GetLastWriteTime).First()
+        Dim info As New ProcessStartInfo("dotnet", String.Format("""{0}"" --port 0 --data ""{1}"" --schema ""{2}""", dll, DataDir, Path.Combine(Root, "src", "Xpire.sql")))
+        info.UseShellExecute = False
+        info.RedirectStandardOutput = True
+        Server = Process.Start(info)
+        Environment.SetEnvironmentVariable("PATH", Path.GetDirectoryName(Directory.GetFiles(Path.Combine(Root, "stubs", "Explorer", "bin"), "explorer.exe", SearchOption.AllDirectories).OrderByDescending(AddressOf File.GetLastWriteTime).First()) & Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
+        Dim line As String = Server.StandardOutput.ReadLine()
+        Dim port As String = line.Substring(line.LastIndexOf(":"c) + 1)
+        Dim ui As New Thread(AddressOf UiLoop)
+        ui.IsBackground = True
+        ui.SetApartmentState(ApartmentState.STA)
+        ui.Start()
+        Run(Sub()
+                Settings("ConnectionString") = "Data Source=127.0.0.1," & port & ";Initial Catalog=Xpire;User ID=xpire;Password=xpire;Pooling=False"
+                Settings.LIC = ""
+                Settings.Username = ""
+            End Sub)
+    End Sub
+
+    Friend ReadOnly Property Settings As Global.Xpire.My.MySettings
+        Get
+            Return Global.Xpire.My.MySettings.Default
+        End Get
+    End Property
+
+    ''' <summary>The program's default form instances, which live on the UI thread.</summary>
+    Friend ReadOnly Property Forms As Global.Xpire.My.MyProject.MyForms
+        Get
+            Return Global.Xpire.My.MyProject.Forms
+        End Get
+    End Property
+
+    Private Sub UiLoop()
+        DialogTimer = New System.Windows.Forms.Timer()
+        DialogTimer.Interval = 50
+        AddHandler DialogTimer.Tick, AddressOf AnswerDialogs
+        DialogTimer.Start()
+        For Each job As Action In Work.GetConsumingEnumerable()
+            job()
+        Next
+    End Sub
+
+    ''' <summary>Runs the action on the UI thread and hands back its exception.</summary>
+    Public Sub Run(ByVal action As Action)
+        Dim failure As Exception = Nothing
+        Using done As New ManualResetEventSlim()
+            Work.Add(Sub()
+                         Try
+                             action()
+                         Catch ex As Exception
+                             failure = ex
+                         End Try
+                         done.Set()
+                     End Sub)
+            If Not done.Wait(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("The UI thread did not come back")
+        End Using
+        If failure IsNot Nothing Then Throw New TargetInvocationException(failure.Message, failure)
+    End Sub
+
+    ''' <summary>Lets the UI thread handle its messages until the condition holds, at most 20 seconds.</summary>
+    Public Function Pump(ByVal condition As Func(Of Boolean)) As Boolean
+        Dim until As Date = Now.AddSeconds(20)
+        Do Until condition()
+            If Now > until Then Return False
+            Application.DoEvents()
+            Thread.Sleep(20)
+        Loop
+        Return True
+    End Function
+
+    ''' <summary>The next message boxes are answered with these results; any other gets OK.</summary>
+    Public Sub Answer(ByVal ParamArray results As DialogResult())
+        For Each r As DialogResult In results
+            Answers.Enqueue(r)
+        Next
+    End Sub
+
+    ''' <summary>When a form of type T is next shown, the action gets it.</summary>
+    Public Sub Expect(Of T As Form)(ByVal action As Action(Of T))
+        Expected.Enqueue(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) action(DirectCast(f, T))))
+    End Sub
+
+    Public Function LastMessage() As String
+        Return If(Messages.Count = 0, "", Messages(Messages.Count - 1))
+    End Function
+
+    Private Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
+        Handled.RemoveWhere(Function(f) Not f.Visible)
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If Not f.Visible OrElse Handled.Contains(f) Then Continue For
+            If f.GetType().Name = "MessageBoxForm" Then
+                Handled.Add(f)
+                Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
+            ElseIf f.Modal AndAlso Expected.Count > 0 AndAlso Expected.Peek().Key Is f.GetType() Then
+                Handled.Add(f)
+                Expected.Dequeue().Value.Invoke(f)
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Work.CompleteAdding()
+        If Not Server.HasExited Then Server.Kill()
+    End Sub
+End Class
+
+<CollectionDefinition("Program")>
+Public Class ProgramCollection
+    Implements ICollectionFixture(Of AppFixture)
+End Class
