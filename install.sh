@@ -1,6 +1,6 @@
 #!/usr/bin/env bash
 # Installs what Xpire needs on Debian (Mono with WinForms, Xvfb, CUPS with the PDF printer) and
-# starts CUPS with a default printer named PDF; printed pages land under /var/spool/cups-pdf/.
+# starts CUPS with a default printer named PDF; printed pages land as PDF files in ~/PDF.
 set -e
 need=""
 for p in mono-complete xvfb xauth cups printer-driver-cups-pdf; do

@@ -13,4 +13,4 @@ dotnet stubs/SqlServer/bin/Release/net10.0/SqlServer.dll --port 1433 --data "${X
 server=$!
 trap 'kill $server' EXIT
 until grep -q listening /tmp/xpire-sqlserver.log; do kill -0 $server; sleep 0.2; done
-PATH="$PWD/stubs/Explorer/bin/Release/net48:$PATH" MONO_IOMAP=all mono src/bin/Release/net48/Xpire.exe
+PATH="$PWD/stubs/Explorer/bin/Release/net48/path:$PATH" MONO_IOMAP=all mono src/bin/Release/net48/Xpire.exe

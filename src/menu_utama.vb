@@ -120,10 +120,11 @@ Public Class menu_utama
     End Sub
 
     Private Sub cmd_Exit_Execute(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmd_Exit.Execute
-        ' Unlike log out, this closes Login instead of showing it.
+        ' Unlike log out, this closes Login instead of showing it; after this window, whose
+        ' disposal shows Login again.
         Kosongkan()
-        Login.Close()
         Me.Close()
+        Login.Close()
         My.Settings.Username = ""
         My.Settings.Save()
     End Sub

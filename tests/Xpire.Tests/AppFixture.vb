@@ -32,7 +32,7 @@ Public Class AppFixture
         info.UseShellExecute = False
         info.RedirectStandardOutput = True
         Server = Process.Start(info)
-        Environment.SetEnvironmentVariable("PATH", Path.GetDirectoryName(Directory.GetFiles(Path.Combine(Root, "stubs", "Explorer", "bin"), "explorer.exe", SearchOption.AllDirectories).OrderByDescending(AddressOf File.GetLastWriteTime).First()) & Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
+        Environment.SetEnvironmentVariable("PATH", Directory.GetDirectories(Path.Combine(Root, "stubs", "Explorer", "bin"), "path", SearchOption.AllDirectories).OrderByDescending(AddressOf Directory.GetLastWriteTime).First() & Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
         Dim line As String = Server.StandardOutput.ReadLine()
         Dim port As String = line.Substring(line.LastIndexOf(":"c) + 1)
         Dim ui As New Thread(AddressOf UiLoop)
@@ -104,7 +104,7 @@ Public Class AppFixture
         Next
     End Sub
 
-    ''' <summary>When a form of type T is next shown, the action gets it.</summary>
+    ''' <summary>When a form of type T is next shown modally, the action gets it once the dialog's own loop runs.</summary>
     Public Sub Expect(Of T As Form)(ByVal action As Action(Of T))
         Expected.Enqueue(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) action(DirectCast(f, T))))
     End Sub
@@ -123,9 +123,71 @@ Public Class AppFixture
                 f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
             ElseIf f.Modal AndAlso Expected.Count > 0 AndAlso Expected.Peek().Key Is f.GetType() Then
                 Handled.Add(f)
-                Expected.Dequeue().Value.Invoke(f)
+                Dim action As Action(Of Form) = Expected.Dequeue().Value
+                f.BeginInvoke(New Action(Sub() action(f)))
             End If
         Next
+    End Sub
+
+    ''' <summary>Starts the program at SPLASH; with no licence stored, Trial is chosen. Ends at Login.</summary>
+    Public Sub StartToLogin()
+        If Settings.LIC = "" Then
+            Expect(Of License_12)(Sub(f)
+                                      f.rb_Trial.Checked = True
+                                      f.BTNOK.PerformClick()
+                                  End Sub)
+        End If
+        Forms.SPLASH.Show()
+        Assert.True(Pump(Function() Forms.Login.Visible), "Login did not show")
+    End Sub
+
+    ''' <summary>Signs in through Login and hands back the main window.</summary>
+    Public Function SignIn(ByVal user As String, ByVal password As String) As menu_utama
+        StartToLogin()
+        Forms.Login.TXTName.Text = user
+        Forms.Login.TXTPass.Text = password
+        Forms.Login.btnLogin.PerformClick()
+        Assert.True(Pump(Function() Main() IsNot Nothing), "The main window did not show: " & LastMessage())
+        Return Main()
+    End Function
+
+    Public Function Main() As menu_utama
+        Return Application.OpenForms.OfType(Of menu_utama)().FirstOrDefault(Function(f) f.Visible)
+    End Function
+
+    ''' <summary>The page the main window shows.</summary>
+    Public Function Page(Of T As Control)() As T
+        Return DirectCast(Main().PNLUtama.Controls(0), T)
+    End Function
+
+    ''' <summary>Closes what a test left open, back to no window shown.</summary>
+    Public Sub Reset()
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If TypeOf f Is menu_utama Then f.Close()
+        Next
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Close()
+        Next
+        Application.DoEvents()
+        Messages.Clear()
+        Handled.Clear()
+        Answers.Clear()
+        Expected.Clear()
+    End Sub
+
+    ''' <summary>How many of today's log lines hold the text.</summary>
+    Public Function LogCount(ByVal text As String) As Integer
+        Return New c_Log().SearchLog_Select(Format(Today, "MM/dd/yyy"), text).Tables(0).Rows.Count
+    End Function
+
+    ''' <summary>The drop-down menu item with this text.</summary>
+    Public Function MenuItem(ByVal menu As ComponentFactory.Krypton.Toolkit.KryptonContextMenu, ByVal text As String) As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+        Return menu.Items.OfType(Of ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems)().SelectMany(Function(g) g.Items).OfType(Of ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem)().First(Function(i) i.Text = text)
+    End Function
+
+    ''' <summary>Raises a control's event as a user's action would, through its protected On... method.</summary>
+    Public Sub Fire(ByVal control As Object, ByVal onEvent As String, ByVal args As EventArgs)
+        control.GetType().GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public, Nothing, New Type() {args.GetType()}, Nothing).Invoke(control, New Object() {args})
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
