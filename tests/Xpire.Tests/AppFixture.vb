@@ -16,11 +16,12 @@ Public Class AppFixture
     Public ReadOnly DataDir As String = Path.Combine(Path.GetTempPath(), "xpire-test-" & Guid.NewGuid().ToString("N"))
     Public ReadOnly Messages As New List(Of String)
     Private ReadOnly Answers As New Queue(Of DialogResult)
-    Private ReadOnly Expected As New Queue(Of KeyValuePair(Of Type, Action(Of Form)))
+    Private ReadOnly Expected As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
     Private ReadOnly Handled As New HashSet(Of Form)
     Private ReadOnly Work As New BlockingCollection(Of Action)
     Private ReadOnly Server As Process
     Private DialogTimer As System.Windows.Forms.Timer
+    Private Stuck As Boolean
 
     Public Sub New()
         Root = AppDomain.CurrentDomain.BaseDirectory
@@ -81,7 +82,13 @@ Public Class AppFixture
                          End Try
                          done.Set()
                      End Sub)
-            If Not done.Wait(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("The UI thread did not come back")
+            If Not done.Wait(TimeSpan.FromSeconds(60)) Then
+                ' A dialog nobody expected: close every one until the test's action comes back.
+                Stuck = True
+                done.Wait(TimeSpan.FromSeconds(30))
+                Stuck = False
+                Throw New TimeoutException("A dialog was left open: " & String.Join(" | ", Messages))
+            End If
         End Using
         If failure IsNot Nothing Then Throw New TargetInvocationException(failure.Message, failure)
     End Sub
@@ -106,7 +113,12 @@ Public Class AppFixture
 
     ''' <summary>When a form of type T is next shown modally, the action gets it once the dialog's own loop runs.</summary>
     Public Sub Expect(Of T As Form)(ByVal action As Action(Of T))
-        Expected.Enqueue(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) action(DirectCast(f, T))))
+        Expect(Function(f) TypeOf f Is T, Sub(f) action(DirectCast(f, T)))
+    End Sub
+
+    ''' <summary>When a modal form that fits is next shown, the action gets it.</summary>
+    Public Sub Expect(ByVal fits As Func(Of Form, Boolean), ByVal action As Action(Of Form))
+        Expected.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(fits, action))
     End Sub
 
     Public Function LastMessage() As String
@@ -114,14 +126,16 @@ Public Class AppFixture
     End Function
 
     Private Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
-        Handled.RemoveWhere(Function(f) Not f.Visible)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If Stuck AndAlso f.Modal Then f.DialogResult = DialogResult.Cancel
             If Not f.Visible OrElse Handled.Contains(f) Then Continue For
+            Dim shown As Form = f
+            AddHandler f.VisibleChanged, Sub() If Not shown.Visible Then Handled.Remove(shown)
             If f.GetType().Name = "MessageBoxForm" Then
                 Handled.Add(f)
                 Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                 f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
-            ElseIf f.Modal AndAlso Expected.Count > 0 AndAlso Expected.Peek().Key Is f.GetType() Then
+            ElseIf f.Modal AndAlso Expected.Count > 0 AndAlso Expected.Peek().Key(f) Then
                 Handled.Add(f)
                 Dim action As Action(Of Form) = Expected.Dequeue().Value
                 f.BeginInvoke(New Action(Sub() action(f)))
