@@ -31,6 +31,15 @@ Public Class ArchiveTests
         Next
     End Sub
 
+    ''' <summary>The archive's next image, stored as a scan is, with the scanned file's content.</summary>
+    Private Function StoreImage(ByVal code As String) As String
+        Dim data As New c_entry
+        data.CreateFolder(code)
+        Dim image As String = data.SaveImage(code, data.CreateImageName(code))
+        File.Copy(Environment.GetEnvironmentVariable("XPIRE_SCAN_FILE"), image)
+        Return image
+    End Function
+
     Private Function SearchPage(ByVal main As menu_utama) As UC_Pencarian
         Fx.Fire(main.LBLPencarian, "OnClick", EventArgs.Empty)
         Return Fx.Page(Of UC_Pencarian)()
@@ -102,10 +111,7 @@ Public Class ArchiveTests
                    page.txtSearch.Text = "title 12"
                    Assert.Equal("Showing 1 to 1 of 1", page.LBLShowing.Text)
                    Dim code As String = CStr(page.DGVPencarian.Rows(0).Cells(0).Value)
-                   Dim data As New c_entry
-                   data.CreateFolder(code)
-                   Dim image As String = data.SaveImage(code, data.CreateImageName(code))
-                   Call New Bitmap(Environment.GetEnvironmentVariable("XPIRE_SCAN_FILE")).Save(image)
+                   Dim image As String = StoreImage(code)
                    SelectArchive(page, 0)
                    Assert.Equal({code, "Title 12", "05 March 2024"}, {page.lblNoArsip.Text, page.lblName.Text, page.lblDate.Text})
                    Assert.Equal(image, page.PictureBox1.ImageLocation)
@@ -148,10 +154,7 @@ Public Class ArchiveTests
                    SelectArchive(page, 0)
                    page.btnOpen.PerformClick()
                    Assert.Equal("Please select image first", Fx.LastMessage())
-                   Dim code As String = page.lblNoArsip.Text
-                   Dim data As New c_entry
-                   data.CreateFolder(code)
-                   Call New Bitmap(Environment.GetEnvironmentVariable("XPIRE_SCAN_FILE")).Save(data.SaveImage(code, data.CreateImageName(code)))
+                   StoreImage(page.lblNoArsip.Text)
                    SelectArchive(page, 0)
                    Dim pages As Integer = -1
                    Fx.Expect(Of PrintPreviewDialog)(Sub(f)
