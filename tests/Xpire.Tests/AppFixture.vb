@@ -125,18 +125,28 @@ Public Class AppFixture
         Return If(Messages.Count = 0, "", Messages(Messages.Count - 1))
     End Function
 
+    ''' <summary>Marks the shown form as dealt with until it is hidden again.</summary>
+    Private Sub Take(ByVal f As Form)
+        Handled.Add(f)
+        Dim hidden As EventHandler = Nothing
+        hidden = Sub()
+                     If f.Visible Then Return
+                     Handled.Remove(f)
+                     RemoveHandler f.VisibleChanged, hidden
+                 End Sub
+        AddHandler f.VisibleChanged, hidden
+    End Sub
+
     Private Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Stuck AndAlso f.Modal Then f.DialogResult = DialogResult.Cancel
             If Not f.Visible OrElse Handled.Contains(f) Then Continue For
-            Dim shown As Form = f
-            AddHandler f.VisibleChanged, Sub() If Not shown.Visible Then Handled.Remove(shown)
             If f.GetType().Name = "MessageBoxForm" Then
-                Handled.Add(f)
+                Take(f)
                 Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                 f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
             ElseIf f.Modal AndAlso Expected.Count > 0 AndAlso Expected.Peek().Key(f) Then
-                Handled.Add(f)
+                Take(f)
                 Dim action As Action(Of Form) = Expected.Dequeue().Value
                 f.BeginInvoke(New Action(Sub() action(f)))
             End If
