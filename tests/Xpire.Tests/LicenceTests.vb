@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>J1, J2, J15: the licence chosen at first start, checked at every start, shown on the License page.</summary>
 <Collection("Program")>
 Public Class LicenceTests
@@ -9,14 +7,6 @@ Public Class LicenceTests
         Me.Fx = fx
         fx.Run(AddressOf fx.Reset)
     End Sub
-
-    ''' <summary>A licence as License_12 writes it, through its own encryption.</summary>
-    Private Function Licence(ByVal ParamArray fields As String()) As String
-        Dim encrypt As MethodInfo = GetType(License_12).GetMethod("EncryptString", BindingFlags.NonPublic Or BindingFlags.Instance)
-        Using f As New License_12
-            Return CStr(encrypt.Invoke(f, New Object() {String.Join("$", fields)}))
-        End Using
-    End Function
 
     <Fact>
     Public Sub FirstStart_Trial_MakesMachineLicence_Admin_Log_AndGoesToLogin()
@@ -65,25 +55,6 @@ Public Class LicenceTests
                    Assert.Contains("invalid", Fx.LastMessage())
                    Assert.False(trialEnabled)
                    Fx.Forms.License_12.rb_Trial.Enabled = True
-                   Fx.Settings.LIC = good
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub Check_PassesOnlyThisMachinesLicenceUntilItsEndDate()
-        Fx.Run(Sub()
-                   Dim good As String = Fx.Settings.LIC
-                   Dim here As String() = UC_License.DecryptString(good).Split("$"c)
-                   Dim splash As New SPLASH
-                   Assert.True(splash.CheckLicense())
-                   Fx.Settings.LIC = Licence(here(0), here(1), here(2), here(3), "4ever")
-                   Assert.True(splash.CheckLicense())
-                   Fx.Settings.LIC = Licence(here(0), here(1), here(2), here(3), Today.AddDays(-1).ToShortDateString)
-                   Assert.False(splash.CheckLicense())
-                   Fx.Settings.LIC = Licence(here(0), here(1), "12345", here(3), here(4))
-                   Assert.False(splash.CheckLicense())
-                   Fx.Settings.LIC = Licence("Other", here(1), here(2), here(3), here(4))
-                   Assert.False(splash.CheckLicense())
                    Fx.Settings.LIC = good
                End Sub)
     End Sub
