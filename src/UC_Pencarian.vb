@@ -208,6 +208,9 @@ Public Class UC_Pencarian
             ' "Open" shows a print preview of the selected image, not a file viewer.
             PrintPreviewDialog1Pencarian.Document = PrintDocument1Pencarian
             PrintPreviewDialog1Pencarian.ShowDialog(Me)
+            ' Mono's preview leaves its controller on the document and its hidden status form open.
+            PrintDocument1Pencarian.PrintController = New StandardPrintController
+            If Application.OpenForms("PrintingDialog") IsNot Nothing Then Application.OpenForms("PrintingDialog").Close()
         End If
     End Sub
 
@@ -424,6 +427,9 @@ Public Class UC_Pencarian
                 ' for the preview.
                 PrintPreviewDialog1Pencarian.Document = PrintDocument1Pencarian
                 PrintPreviewDialog1Pencarian.ShowDialog(Me)
+                ' Mono's preview leaves its controller on the document and its hidden status form open.
+                PrintDocument1Pencarian.PrintController = New StandardPrintController
+                If Application.OpenForms("PrintingDialog") IsNot Nothing Then Application.OpenForms("PrintingDialog").Close()
             End If
         End With
     End Sub

@@ -156,13 +156,16 @@ Public Class ArchiveTests
                    Assert.Equal("Please select image first", Fx.LastMessage())
                    StoreImage(page.lblNoArsip.Text)
                    SelectArchive(page, 0)
-                   Dim pages As Integer = -1
+                   Dim drawn As Integer = 0
+                   AddHandler page.PrintDocument1Pencarian.PrintPage, Sub() drawn += 1
                    Fx.Expect(Of PrintPreviewDialog)(Sub(f)
-                                                        pages = f.PrintPreviewControl.Rows
+                                                        Fx.Pump(Function() drawn > 0)
                                                         f.Close()
                                                     End Sub)
                    page.btnOpen.PerformClick()
-                   Assert.Equal(1, pages)
+                   Assert.Equal(1, drawn)
+                   Application.DoEvents()
+                   Assert.Empty(Application.OpenForms.Cast(Of Form)().Where(Function(f) TypeOf f Is PrintPreviewDialog OrElse f.Name = "PrintingDialog"))
                    Dim pdfs As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
                    Directory.CreateDirectory(pdfs)
                    Dim before As Integer = Directory.GetFiles(pdfs).Length
