@@ -41,6 +41,7 @@ Public Class Edit_Archive
         If msg = "Saving Success" Then
             MsgBox(msg, MsgBoxStyle.Information, "")
             WriteLog("Edit Archive", "Update Archive Success")
+            Clear()
         Else
             MsgBox(msg, MsgBoxStyle.Critical, "Error")
         End If
@@ -130,10 +131,6 @@ Public Class Edit_Archive
         Else
             SaveArchive()
         End If
-
-        ' This runs after a save, a failed save or a cancelled prompt alike. Once past the two
-        ' checks above, the form always closes.
-        Clear()
     End Sub
 
     Private Sub _twain32_AcquireCompleted(ByVal sender As Object, ByVal e As System.EventArgs) Handles _twain32.AcquireCompleted
@@ -176,6 +173,7 @@ Public Class Edit_Archive
                 _twain32.Acquire()
             End If
         Catch ex As Exception
+            MsgBox("Error :" & vbCrLf & ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
 

@@ -107,7 +107,7 @@ Public Class UC_Pencarian
             Return
         End If
 
-        If currentPage = PageCount Then
+        If currentPage = PageCount And currentPage > 1 Then
             recNo = pageSize * (currentPage - 2)
         End If
         currentPage -= 1
@@ -277,7 +277,8 @@ Public Class UC_Pencarian
     End Sub
 
     Private Sub txtPageSize_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPageSize.SelectedIndexChanged
-        Call Initial_Load_Grid()
+        ' With a search term in the box, dtSource already holds its results.
+        If txtSearch.Text = "" Then Call Initial_Load_Grid()
         Call TampilGrid()
         Me.DGVPencarian.Focus()
     End Sub
@@ -340,10 +341,10 @@ Public Class UC_Pencarian
             Exit Sub
         Else
             Dim Action As New c_pencarian
-            ' dtSource is replaced by the detail result, and Rows(0) below expects at least one
-            ' row.
+            ' The detail result goes to a local dtSource, so the paged list stays as it is, and
+            ' Rows(0) below expects at least one row.
             DS = Action.GetDetail(lblNoArsip.Text.Trim)
-            dtSource = DS.Tables(0)
+            Dim dtSource As DataTable = DS.Tables(0)
 
             With Detail_Arsip
                 .lblArsip.Text = dtSource.Rows(0)("no_arsip").ToString
@@ -370,7 +371,7 @@ Public Class UC_Pencarian
         Else
             Dim Action As New c_pencarian
             DS = Action.GetDetail(lblNoArsip.Text.Trim)
-            dtSource = DS.Tables(0)
+            Dim dtSource As DataTable = DS.Tables(0)
 
             With Edit_Archive
                 .txtArchiveCode.Text = dtSource.Rows(0)("no_arsip").ToString
@@ -406,13 +407,14 @@ Public Class UC_Pencarian
         With LV
             If .Items.Count = 0 Then Exit Sub
             ' SubItems(0) is the file name and SubItems(1) is the full path, as built in
-            ' CreateRow_LV. The selection is recorded even when the file is missing; only the
-            ' preview depends on File.Exists.
+            ' CreateRow_LV. A missing file clears the selection, as there is no image to open.
             ImageSelected = .FocusedItem.SubItems(0).Text
             PathSelected = .FocusedItem.SubItems(1).Text
             If System.IO.File.Exists(PathSelected) Then
                 PictureBox1.ImageLocation = PathSelected
                 PictureBox1.SizeMode = PictureBoxSizeMode.StretchImage
+            Else
+                PathSelected = ""
             End If
         End With
     End Sub
@@ -430,6 +432,8 @@ Public Class UC_Pencarian
                 ' Mono's preview leaves its controller on the document and its hidden status form open.
                 PrintDocument1Pencarian.PrintController = New StandardPrintController
                 If Application.OpenForms("PrintingDialog") IsNot Nothing Then Application.OpenForms("PrintingDialog").Close()
+            Else
+                PathSelected = ""
             End If
         End With
     End Sub

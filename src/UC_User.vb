@@ -40,7 +40,7 @@ Public Class UC_User
     Private Sub dgv_CellMouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DGV.CellMouseUp
         On Error Resume Next
 
-        If e.Button = MouseButtons.Right Then
+        If e.Button = MouseButtons.Right And e.RowIndex >= 0 Then
             DGV.Rows(e.RowIndex).Selected = True
             DGV.CurrentCell = DGV.Rows(e.RowIndex).Cells(1)
 
@@ -102,6 +102,7 @@ Public Class UC_User
             End With
 
         Catch ex As Exception
+            MsgBox("Error : " & vbNewLine & ex.Message, MsgBoxStyle.Exclamation, "")
             WriteLog("User", ex.Message)
         End Try
     End Sub

@@ -21,7 +21,7 @@ Public Class c_Setting
             If Directory.Exists(RootPath) Then
                 Directory.Delete(RootPath, True)
             End If
-            If Not Directory.Exists(RootPath) Then
+            If RootPath <> "" And Not Directory.Exists(RootPath) Then
                 Directory.CreateDirectory(RootPath)
             End If
             Result = "Delete Success"

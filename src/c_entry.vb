@@ -4,7 +4,7 @@ Public Class c_entry
         Dim _no As String = ""
         Try
             Koneksi()
-            Cmd = New SqlCommand("select no_arsip from tb_arsip order by no_arsip desc", Conn)
+            Cmd = New SqlCommand("select no_arsip from tb_arsip order by right(no_arsip, 4) desc", Conn)
             Dr = Cmd.ExecuteReader
             Dr.Read()
             If Not Dr.HasRows Then
@@ -113,16 +113,14 @@ Public Class c_entry
         Dim _message As String = ""
         Try
             Koneksi()
-            Dim _Modified As String = Format(Today, "MM/dd/yyy")
             Dim _tgl_mod As String = Format(Today, "MM/dd/yyy")
-            Dim SqlUpdate As String = "update tb_arsip set no_surat=@DocNumber, tgl_surat=@Date, judul_surat=@Title, keterangan=@Information, tgl_created=@Modified, tgl_modified = @TglMod"
+            Dim SqlUpdate As String = "update tb_arsip set no_surat=@DocNumber, tgl_surat=@Date, judul_surat=@Title, keterangan=@Information, tgl_modified = @TglMod"
             SqlUpdate += " where no_arsip=@ArchiveCode"
             Cmd = New SqlCommand(SqlUpdate, Conn)
             Cmd.Parameters.AddWithValue("@DocNumber", If(DocNumber, ""))
             Cmd.Parameters.AddWithValue("@Date", If(_Date, ""))
             Cmd.Parameters.AddWithValue("@Title", If(Title, ""))
             Cmd.Parameters.AddWithValue("@Information", If(Information, ""))
-            Cmd.Parameters.AddWithValue("@Modified", _Modified)
             Cmd.Parameters.AddWithValue("@TglMod", _tgl_mod)
             Cmd.Parameters.AddWithValue("@ArchiveCode", If(ArchiveCode, ""))
             Cmd.ExecuteNonQuery()
@@ -211,7 +209,7 @@ Public Class c_entry
             Conn.Close()
             'Hapus File
             Dim GetRoot As String = GetPath() & "\" & ArchiveCode & "\*.*"
-            Kill(GetRoot)
+            If Dir(GetRoot) <> "" Then Kill(GetRoot)
         Catch ex As Exception
             Result = ex.Message
             WriteLog("Delete Image All", ex.Message)

@@ -37,6 +37,7 @@ Public Class Database
     Conn.CreateFunction(Of Object, String)("tsql_dt", Function(v) ToDt(v, False), True)
     Conn.CreateFunction(Of Object, String)("tsql_date", Function(v) ToDt(v, True), True)
     Conn.CreateFunction(Of String)("tsql_now", Function() Canon(DateTime.Now), False)
+    Conn.CreateFunction(Of String, Integer, String)("right", Function(s, n) If(s Is Nothing, Nothing, s.Substring(Math.Max(0, s.Length - n))), True)
     Query("create table if not exists _procs(name text primary key collate nocase, params text, body text)")
     LoadDateCols()
   End Sub

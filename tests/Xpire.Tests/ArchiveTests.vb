@@ -85,6 +85,12 @@ Public Class ArchiveTests
                    Assert.Equal({first, "Tax letter"}, {rows.Rows(0)(0), rows.Rows(0)(2)})
                    Assert.Equal({page.txtArchiveCode.Text.Substring(0, 8) & "0002", "B-2", "Bank letter", "second"}, {rows.Rows(1)(0), rows.Rows(1)(1), rows.Rows(1)(2), rows.Rows(1)(4)})
                    Assert.True(Fx.LogCount("Save Archive Success") >= 2)
+                   ' A code from last December keeps the running number going in the new year.
+                   Call New c_Setting().DeleteArchive()
+                   Dim data As New c_entry
+                   data.InitialSaveArchive("1231" & (Today.Year - 1) & "0001", "D", "Old", "12/31/" & (Today.Year - 1), "")
+                   data.InitialSaveArchive(data.AutoCode(), "N", "New", "01/02/" & Today.Year, "")
+                   Assert.Equal(Format(Today, "MMddyyy") & "0003", data.AutoCode())
                End Sub)
     End Sub
 
@@ -110,6 +116,12 @@ Public Class ArchiveTests
                    Assert.Equal("Showing 1 to 12 of 12", page.LBLShowing.Text)
                    page.txtSearch.Text = "title 12"
                    Assert.Equal("Showing 1 to 1 of 1", page.LBLShowing.Text)
+                   page.txtPageSize.SelectedIndex = 2
+                   Assert.Equal("Showing 1 to 1 of 1", page.LBLShowing.Text)
+                   page.btnPreviousPage.PerformClick()
+                   Assert.Equal("You are at the First Page!", Fx.LastMessage())
+                   page.btnNextPage.PerformClick()
+                   Assert.Equal("You are at the Last Page!", Fx.LastMessage())
                    Dim code As String = CStr(page.DGVPencarian.Rows(0).Cells(0).Value)
                    Dim image As String = StoreImage(code)
                    SelectArchive(page, 0)
@@ -131,7 +143,7 @@ Public Class ArchiveTests
     <Fact>
     Public Sub DetailDialog_ShowsTheArchive()
         Fx.Run(Sub()
-                   Archives(1)
+                   Archives(11)
                    Dim page As UC_Pencarian = SearchPage(Fx.SignIn("admin", "admin"))
                    page.btnDetail.PerformClick()
                    Assert.Equal("Select archive first, please !", Fx.LastMessage())
@@ -143,6 +155,8 @@ Public Class ArchiveTests
                                               End Sub)
                    page.btnDetail.PerformClick()
                    Assert.Equal({"DOC-1", "Title 1", "05 March 2024", "Info 1", Format(Today, "dd MMMM yyy"), " - "}, shown)
+                   page.btnNextPage.PerformClick()
+                   Assert.Equal("Showing 11 to 11 of 11", page.LBLShowing.Text)
                End Sub)
     End Sub
 
@@ -153,8 +167,12 @@ Public Class ArchiveTests
                    Dim page As UC_Pencarian = SearchPage(Fx.SignIn("admin", "admin"))
                    SelectArchive(page, 0)
                    page.btnOpen.PerformClick()
-                   Assert.Equal("Please select image first", Fx.LastMessage())
-                   StoreImage(page.lblNoArsip.Text)
+                   Dim image As String = StoreImage(page.lblNoArsip.Text)
+                   File.Move(image, image & ".away")
+                   SelectArchive(page, 0)
+                   page.btnOpen.PerformClick()
+                   Assert.Equal({"Please select image first", "Please select image first"}, Fx.Messages.ToArray())
+                   File.Move(image & ".away", image)
                    SelectArchive(page, 0)
                    Dim drawn As Integer = 0
                    AddHandler page.PrintDocument1Pencarian.PrintPage, Sub() drawn += 1
@@ -207,17 +225,35 @@ Public Class ArchiveTests
     <Fact>
     Public Sub EditDialog_Scans_ShowsPages_Deletes_Saves_AndDeletesTheArchive()
         Fx.Run(Sub()
-                   Archives(1)
+                   Archives(11)
+                   Koneksi()
+                   Dim created As New SqlClient.SqlCommand("update tb_arsip set tgl_created = @date", Conn)
+                   created.Parameters.AddWithValue("@date", "01/02/2020")
+                   created.ExecuteNonQuery()
                    Dim page As UC_Pencarian = SearchPage(Fx.SignIn("admin", "admin"))
                    SelectArchive(page, 0)
                    Dim code As String = page.lblNoArsip.Text
+                   Fx.Expect(Of Edit_Archive)(Sub(f) f.Close())
+                   page.btnEdit.PerformClick()
+                   page.btnNextPage.PerformClick()
+                   Assert.Equal("Showing 11 to 11 of 11", page.LBLShowing.Text)
+                   page.btnFirstPage.PerformClick()
                    Fx.Expect(Of Edit_Archive)(Sub(f)
+                                                  Environment.SetEnvironmentVariable("XPIRE_SCAN_FILE", "")
+                                                  f.btnScan.PerformClick()
+                                                  Environment.SetEnvironmentVariable("XPIRE_SCAN_FILE", Path.Combine(Fx.DataDir, "scan.png"))
+                                                  Assert.StartsWith("Error :" & vbCrLf & "No paper in the scanner", Fx.LastMessage())
                                                   f.btnScan.PerformClick()
                                                   f.btnScan.PerformClick()
                                                   f.btnScan.PerformClick()
                                                   Assert.Equal(3, f.LV.Items.Count)
                                                   Assert.Equal(3, f.KryptonNavigator1.Pages.Count)
                                                   Assert.True(File.Exists(Path.Combine(Folder, code, code & "003.jpg")))
+                                                  f.txtTitle.Text = ""
+                                                  Fx.Answer(DialogResult.Cancel)
+                                                  f.btnSave.PerformClick()
+                                                  Assert.Equal({code, "Info 1"}, {f.txtArchiveCode.Text, f.txtInfo.Text})
+                                                  Assert.Equal(3, f.LV.Items.Count)
                                                   f.LV.Items(0).Focused = True
                                                   Fx.Fire(f.LV, "OnDoubleClick", EventArgs.Empty)
                                                   Assert.Equal(f.LV.Items(0).SubItems(1).Text, DirectCast(f.KryptonNavigator1.SelectedPage.Controls(0), PictureBox).ImageLocation)
@@ -238,6 +274,7 @@ Public Class ArchiveTests
                    Dim row As DataRow = New c_pencarian().GetDetail(code).Tables(0).Rows(0)
                    Assert.Equal("Changed", row("judul_surat"))
                    Assert.Equal(Today, row("tgl_modified"))
+                   Assert.Equal(#1/2/2020#, row("tgl_created"))
                    page = Fx.Page(Of UC_Pencarian)()
                    SelectArchive(page, 0)
                    Fx.Expect(Of Edit_Archive)(Sub(f)
