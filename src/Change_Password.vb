@@ -1,7 +1,7 @@
 Public Class Change_Password
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         If txtConfirm.Text = "" Or txtNew.Text = "" Or txtOld.Text = "" Then
-            MsgBox("Please Complete the field", 48, "Warning")
+            MsgBox("Please Complete the field", MsgBoxStyle.Exclamation, "Warning")
         Else
             Dim cPass As New c_Setting
             Dim HasilCheck As String = cPass.CheckPassword(txtOld.Text)
@@ -9,13 +9,13 @@ Public Class Change_Password
                 ' Shows the same text as a wrong old password, so the user cannot tell which check
                 ' failed.
                 If txtNew.Text <> txtConfirm.Text Then
-                    MsgBox("Incorrect Password", 48, "Warning")
+                    MsgBox("Incorrect Password", MsgBoxStyle.Exclamation, "Warning")
                 Else
                     Dim hasil As String = cPass.ChangePassword(txtNew.Text)
                     ' Success is recognised only by this exact returned text; any other string is
                     ' shown as a warning.
                     If hasil = "Change Password Success" Then
-                        MsgBox(hasil, 64, "")
+                        MsgBox(hasil, MsgBoxStyle.Information, "")
                         Call WriteLog("Change Password", "Change Password Success")
                         ' The login screen is shown with its fields cleared before this dialog and
                         ' the main menu close, so the user must sign in again.
@@ -25,11 +25,11 @@ Public Class Change_Password
                         Me.Close()
                         menu_utama.Close()
                     Else
-                        MsgBox(hasil, 48, "Warning")
+                        MsgBox(hasil, MsgBoxStyle.Exclamation, "Warning")
                     End If
                 End If
             Else
-                MsgBox("Incorrect Password", 48, "Warning")
+                MsgBox("Incorrect Password", MsgBoxStyle.Exclamation, "Warning")
             End If
         End If
     End Sub

@@ -81,7 +81,7 @@ Public Class Login
 
     End Sub
     Private Sub TXTPass_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TXTPass.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             Buttonlogin()
         End If
     End Sub
@@ -95,7 +95,7 @@ Public Class Login
     End Sub
 
     Private Sub TXTName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TXTName.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             TXTPass.Focus()
         End If
     End Sub

@@ -258,7 +258,7 @@ Public Class UC_Pencarian
                 Try
                     System.Diagnostics.Process.Start("explorer.exe", folder)
                 Catch ex As Exception
-                    MsgBox("Error : " & Chr(13) & Chr(10) & ex.Message, vbOKOnly + vbExclamation)
+                    MsgBox("Error : " & vbCrLf & ex.Message, vbOKOnly + vbExclamation)
                 End Try
             Else
                 MsgBox("Directory doesn't exixts", vbOKOnly + vbExclamation)

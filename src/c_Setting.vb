@@ -26,7 +26,7 @@ Public Class c_Setting
             End If
             Result = "Delete Success"
         Catch ex As Exception
-            Result = "Error : " + Chr(13) + Chr(10) + ex.Message
+            Result = "Error : " + vbCrLf + ex.Message
             WriteLog("Delete Archive", ex.Message)
         End Try
         Return Result
@@ -40,7 +40,7 @@ Public Class c_Setting
             Cmd.ExecuteNonQuery()
             Result = "Delete Success"
         Catch ex As Exception
-            Result = "Error : " + Chr(13) + Chr(10) + ex.Message
+            Result = "Error : " + vbCrLf + ex.Message
             WriteLog("Delete Log", ex.Message)
         End Try
         Return Result
@@ -55,7 +55,7 @@ Public Class c_Setting
             Cmd.ExecuteNonQuery()
             Result = "Delete Success"
         Catch ex As Exception
-            Result = "Error : " + Chr(13) + Chr(10) + ex.Message
+            Result = "Error : " + vbCrLf + ex.Message
             WriteLog("Delete User", ex.Message)
         End Try
         Return Result
@@ -99,7 +99,7 @@ Public Class c_Setting
             End If
             _message = "Saving Success"
         Catch ex As Exception
-            _message = "Error : " + Chr(13) + Chr(10) + ex.Message
+            _message = "Error : " + vbCrLf + ex.Message
             WriteLog("Save Setting", ex.Message)
         End Try
         Return _message
@@ -193,7 +193,7 @@ Public Class c_Setting
             Cmd.ExecuteNonQuery()
             Result = "Delete Success"
         Catch ex As Exception
-            Result = "Error : " + Chr(13) + Chr(10) + ex.Message
+            Result = "Error : " + vbCrLf + ex.Message
             WriteLog("Delete User", ex.Message)
         End Try
         Return Result
@@ -207,7 +207,7 @@ Public Class c_Setting
             Cmd.ExecuteNonQuery()
             Result = "Delete Success"
         Catch ex As Exception
-            Result = "Error : " + Chr(13) + Chr(10) + ex.Message
+            Result = "Error : " + vbCrLf + ex.Message
             WriteLog("Delete Directory", ex.Message)
         End Try
         Return Result

@@ -104,7 +104,7 @@ Public Class c_entry
             Conn.Close()
             _message = "Saving Success"
         Catch ex As Exception
-            _message = "Error : " + Chr(13) + Chr(10) + ex.Message
+            _message = "Error : " + vbCrLf + ex.Message
             WriteLog("Update Archive", ex.Message)
         End Try
         Return _message
@@ -127,7 +127,7 @@ Public Class c_entry
             Conn.Close()
             _message = "Saving Success"
         Catch ex As Exception
-            _message = "Error : " + Chr(13) + Chr(10) + ex.Message
+            _message = "Error : " + vbCrLf + ex.Message
             WriteLog("Update Archive", ex.Message)
         End Try
         Return _message
