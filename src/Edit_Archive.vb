@@ -22,10 +22,7 @@ Public Class Edit_Archive
 
             .KryptonNavigator1.Pages.Clear()
 
-            menu_utama.PNLUtama.Controls.Clear()
-            Dim u As New UC_Pencarian
-            u.Dock = Windows.Forms.DockStyle.Fill
-            menu_utama.PNLUtama.Controls.Add(u)
+            gotoPage(New UC_Pencarian)
             .Close()
         End With
     End Sub

@@ -76,8 +76,7 @@ Public Class UC_License
     End Sub
 
     Private Sub btnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack.Click
-        Dim frmtools As New UC_MasterData
-        gotoPage(frmtools)
+        gotoPage(New UC_MasterData)
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked

@@ -72,7 +72,6 @@ Public Class UC_Log
     End Sub
 
     Private Sub btnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack.Click
-        Dim halaman As New UC_MasterData
-        gotoPage(halaman)
+        gotoPage(New UC_MasterData)
     End Sub
 End Class

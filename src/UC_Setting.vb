@@ -110,8 +110,6 @@ Public Class UC_Setting
     ''' Despite its name, this clears no fields; it opens a new tools page.
     ''' </summary>
     Sub Clear()
-        Dim Tools As New UC_MasterData
-
-        gotoPage(Tools)
+        gotoPage(New UC_MasterData)
     End Sub
 End Class

@@ -107,7 +107,6 @@ Public Class UC_User
         End Try
     End Sub
     Private Sub btnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack.Click
-        Dim rx As New UC_MasterData
-        gotoPage(rx)
+        gotoPage(New UC_MasterData)
     End Sub
 End Class

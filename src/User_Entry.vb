@@ -9,10 +9,7 @@ Public Class User_Entry
     ''' successful save.
     ''' </summary>
     Sub Clear()
-        menu_utama.PNLUtama.Controls.Clear()
-        Dim frm As New UC_User
-        frm.Dock = DockStyle.Fill
-        menu_utama.PNLUtama.Controls.Add(frm)
+        gotoPage(New UC_User)
         Me.Close()
     End Sub
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click

@@ -26,8 +26,7 @@ Public Class c_entry
         Dr = Cmd.ExecuteReader
         Dr.Read()
         Dim RootPath As String = Dr.Item(0)
-        Dim _folder As String = ArchiveCode
-        Dim completePath As String = RootPath + "\" + _folder
+        Dim completePath As String = RootPath + "\" + ArchiveCode
         If Not System.IO.Directory.Exists(completePath) Then
             System.IO.Directory.CreateDirectory(completePath)
         End If

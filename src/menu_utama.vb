@@ -11,23 +11,15 @@ Public Class menu_utama
     End Sub
 
     Sub TampilPencarian()
-        Dim usrcntrl As UserControl
-        usrcntrl = New UC_Pencarian
-        gotoPage(usrcntrl)
+        gotoPage(New UC_Pencarian)
     End Sub
 
     Sub TampilEntry()
-        Dim usrcntrl As UserControl
-        usrcntrl = New UC_Entry
-        usrcntrl.Dock = DockStyle.Fill
-        gotoPage(usrcntrl)
+        gotoPage(New UC_Entry)
     End Sub
 
     Sub TampilTool()
-        Dim usrcntrl As UserControl
-        usrcntrl = New UC_MasterData
-        usrcntrl.Dock = DockStyle.Fill
-        gotoPage(usrcntrl)
+        gotoPage(New UC_MasterData)
     End Sub
 
     Sub ControlRemove()
