@@ -1,9 +1,6 @@
 Public Class Detail_Arsip
 
-    ''' <summary>
-    ''' Bound through Handles btnClose.Click; renaming that field breaks this wiring.
-    ''' </summary>
-    Private Sub BTNKeluarPencarian_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub
 

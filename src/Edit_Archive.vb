@@ -28,10 +28,10 @@ Public Class Edit_Archive
     End Sub
 
     Public Sub SaveArchive()
-        Dim ImportDB As New c_entry
+        Dim Data As New c_entry
         ' The date is sent as month/day/year text. "yyy" prints the year with at least three
         ' digits, so 5 March 2024 becomes "03/05/2024".
-        Dim msg As String = ImportDB.UpdateArchive(txtArchiveCode.Text, txtDocNumber.Text, txtTitle.Text, Format(DTP.Value, "MM/dd/yyy"), txtInfo.Text)
+        Dim msg As String = Data.UpdateArchive(txtArchiveCode.Text, txtDocNumber.Text, txtTitle.Text, Format(DTP.Value, "MM/dd/yyy"), txtInfo.Text)
 
         ' Success is recognised only by the exact text "Saving Success"; any other returned text
         ' is shown as an error.
@@ -155,13 +155,13 @@ Public Class Edit_Archive
 
     Private Sub btnScan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScan.Click
         Try
-            Dim createFolder As New c_entry
-            Dim b As Boolean = createFolder.CheckArchiveCode(txtArchiveCode.Text)
+            Dim Data As New c_entry
+            Dim b As Boolean = Data.CheckArchiveCode(txtArchiveCode.Text)
 
             ' A new code gets its database entry first. Both branches then open the source picker
             ' and start a scan, whose result arrives in AcquireCompleted.
             If b = False Then
-                createFolder.InitialSaveArchive(txtArchiveCode.Text, txtDocNumber.Text, txtTitle.Text, Format(DTP.Value, "MM/dd/yyy"), txtInfo.Text)
+                Data.InitialSaveArchive(txtArchiveCode.Text, txtDocNumber.Text, txtTitle.Text, Format(DTP.Value, "MM/dd/yyy"), txtInfo.Text)
 
                 _twain32.SelectSource()
                 _twain32.Acquire()
@@ -202,11 +202,11 @@ Public Class Edit_Archive
             MsgBox("Directory can not be opened", MsgBoxStyle.Exclamation)
         Else
             Dim Data As New c_entry
-            Dim fileName As String = Data.GetPath() & "\" & txtArchiveCode.Text
+            Dim folder As String = Data.GetPath() & "\" & txtArchiveCode.Text
 
-            If Directory.Exists(fileName) Then
+            If Directory.Exists(folder) Then
                 Try
-                    Process.Start("explorer.exe", fileName)
+                    Process.Start("explorer.exe", folder)
                 Catch ex As Exception
                     MsgBox("Error : " & vbCrLf & ex.Message, MsgBoxStyle.Critical, "Error")
                 End Try
@@ -290,22 +290,22 @@ Public Class Edit_Archive
                     ' Each file has its own error handling, so one failed file does not stop the
                     ' rest of the selection.
                     Try
-                        Dim folder As New c_entry
-                        folder.CreateFolder(txtArchiveCode.Text)
-                        Dim filename As String = folder.CreateImageName(txtArchiveCode.Text)
-                        Dim b As Boolean = folder.CheckArchiveCode(txtArchiveCode.Text)
+                        Dim Data As New c_entry
+                        Data.CreateFolder(txtArchiveCode.Text)
+                        Dim filename As String = Data.CreateImageName(txtArchiveCode.Text)
+                        Dim b As Boolean = Data.CheckArchiveCode(txtArchiveCode.Text)
                         ' For example, base path "D:\Arsip", code "A01" and name "IMG1" give
                         ' "D:\Arsip\A01\IMG1.jpg".
-                        Dim NewPathImage As String = Path.Combine(folder.GetPath(), txtArchiveCode.Text, filename & ".jpg")
+                        Dim NewPathImage As String = Path.Combine(Data.GetPath(), txtArchiveCode.Text, filename & ".jpg")
 
                         FileCopy(f, NewPathImage)
 
                         ' The entry is created only when CheckArchiveCode did not find the code.
                         If b = False Then
-                            folder.InitialSaveArchive(txtArchiveCode.Text, txtDocNumber.Text, txtTitle.Text, Format(DTP.Value, "MM/dd/yyy"), txtInfo.Text)
+                            Data.InitialSaveArchive(txtArchiveCode.Text, txtDocNumber.Text, txtTitle.Text, Format(DTP.Value, "MM/dd/yyy"), txtInfo.Text)
                         End If
 
-                        folder.SaveImage(txtArchiveCode.Text, filename)
+                        Data.SaveImage(txtArchiveCode.Text, filename)
                         WriteLog("Edit Archive", "Add Image Success")
 
                         LV.Items.Add(filename).SubItems.Add(NewPathImage)

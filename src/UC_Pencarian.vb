@@ -53,7 +53,7 @@ Public Class UC_Pencarian
     Private Sub LoadPage()
         Dim myRow As Integer
         Dim displayRows As Integer
-        Dim maxRowIndex As Integer
+        Dim firstRowIndex As Integer
         Dim dtPage As DataTable
         dtPage = dtSource.Clone
         ' The last page stops at maxRec instead of pageSize * currentPage, so a short final page
@@ -63,14 +63,14 @@ Public Class UC_Pencarian
         Else
             displayRows = pageSize * currentPage
         End If
-        maxRowIndex = recNo
+        firstRowIndex = recNo
         ' With no rows, PageCount is 0 and currentPage is 1, so displayRows would be pageSize;
         ' this check skips the loop instead.
         If dtSource.Rows.Count > 0 Then
             ' displayRows is an exclusive end index, so each page imports rows
             ' recNo..displayRows-1. With 57 rows and a page size of 10, page 3 imports rows 20 to
             ' 29 and leaves recNo at 30.
-            For myRow = maxRowIndex To displayRows - 1
+            For myRow = firstRowIndex To displayRows - 1
                 dtPage.ImportRow(dtSource.Rows(myRow))
                 recNo += 1
             Next

@@ -58,16 +58,16 @@ Public Class UC_User
             Try
                 InRow = DGV.CurrentCell.RowIndex
                 strkey = DGV.Rows(InRow).Cells(0).Value
-                Dim oVendor As New c_User
-                Dim blnresult As String
-                blnresult = oVendor.DeleteUser(strkey)
+                Dim oUser As New c_User
+                Dim strRes As String
+                strRes = oUser.DeleteUser(strkey)
 
-                If blnresult = "Delete Success" Then
-                    MsgBox(blnresult, MsgBoxStyle.Information, "")
+                If strRes = "Delete Success" Then
+                    MsgBox(strRes, MsgBoxStyle.Information, "")
                     WriteLog("User", "Delete User Success")
                     Call BindData()
                 Else
-                    MsgBox("Error : " & vbNewLine & blnresult, MsgBoxStyle.Exclamation, "")
+                    MsgBox("Error : " & vbNewLine & strRes, MsgBoxStyle.Exclamation, "")
                 End If
             Catch ex As Exception
                 MsgBox("Error : " & vbNewLine & ex.Message, MsgBoxStyle.Exclamation, "")

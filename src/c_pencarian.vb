@@ -1,11 +1,11 @@
 Imports System.Data.SqlClient
 Public Class c_pencarian
-    Function GetSearch(ByVal paramerer As String) As DataSet
+    Function GetSearch(ByVal parameter As String) As DataSet
         Try
             Koneksi()
             Cmd = New SqlCommand("get_cari_arsip_sp", Conn)
             Cmd.CommandType = CommandType.StoredProcedure
-            Dim LParam As New SqlParameter("@param", paramerer)
+            Dim LParam As New SqlParameter("@param", parameter)
             Cmd.Parameters.Add(LParam)
             DA = New SqlDataAdapter(Cmd)
             DS = New DataSet
