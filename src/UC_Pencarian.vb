@@ -349,15 +349,15 @@ Public Class UC_Pencarian
             With Detail_Arsip
                 .lblArsip.Text = dtSource.Rows(0)("no_arsip").ToString
                 .lblDocNumb.Text = dtSource.Rows(0)("no_surat").ToString
-                .lblDate.Text = Format(dtSource.Rows(0)("tgl_surat"), "dd MMMM yyy").ToString
+                .lblDate.Text = Format(dtSource.Rows(0)("tgl_surat"), "dd MMMM yyy")
                 .lblTitle.Text = dtSource.Rows(0)("judul_surat").ToString
                 .lblInfo.Text = dtSource.Rows(0)("keterangan").ToString
-                .lblCreate.Text = Format(dtSource.Rows(0)("tgl_created"), "dd MMMM yyy").ToString
+                .lblCreate.Text = Format(dtSource.Rows(0)("tgl_created"), "dd MMMM yyy")
                 ' tgl_modified can be DBNull for a record that was never modified.
                 If IsDBNull(dtSource.Rows(0)("tgl_modified")) Then
                     .lblModif.Text = " - "
                 Else
-                    .lblModif.Text = Format(dtSource.Rows(0)("tgl_modified"), "dd MMMM yyy").ToString
+                    .lblModif.Text = Format(dtSource.Rows(0)("tgl_modified"), "dd MMMM yyy")
                 End If
                 .ShowDialog(Me)
             End With
