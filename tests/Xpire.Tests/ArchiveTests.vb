@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>J5 to J10: entering, searching, showing, printing, opening and editing archives.</summary>
+''' <summary>Entering, searching, showing, printing, opening and editing archives.</summary>
 <Collection("Program")>
 Public Class ArchiveTests
     Private ReadOnly Fx As AppFixture

@@ -1,4 +1,4 @@
-''' <summary>J1, J2, J15: the licence chosen at first start, checked at every start, shown on the License page.</summary>
+''' <summary>The licence chosen at first start, checked at every start, shown on the License page.</summary>
 <Collection("Program")>
 Public Class LicenceTests
     Private ReadOnly Fx As AppFixture

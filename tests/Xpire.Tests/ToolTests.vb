@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>J13 the activity log, J14 the Setting page, J17 the log line each action writes.</summary>
+''' <summary>The activity log, the Setting page and the log line each action writes.</summary>
 <Collection("Program")>
 Public Class ToolTests
     Private ReadOnly Fx As AppFixture

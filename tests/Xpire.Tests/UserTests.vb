@@ -1,4 +1,4 @@
-''' <summary>J3 Login, J4 the main window, J11 the Tools page, J12 user management, J16 Change Password.</summary>
+''' <summary>Login, the main window, the Tools page, user management and Change Password.</summary>
 <Collection("Program")>
 Public Class UserTests
     Private ReadOnly Fx As AppFixture
