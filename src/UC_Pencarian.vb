@@ -208,10 +208,17 @@ Public Class UC_Pencarian
             ' "Open" shows a print preview of the selected image, not a file viewer.
             PrintPreviewDialog1Pencarian.Document = PrintDocument1Pencarian
             PrintPreviewDialog1Pencarian.ShowDialog(Me)
-            ' Mono's preview leaves its controller on the document and its hidden status form open.
-            PrintDocument1Pencarian.PrintController = New StandardPrintController
-            If Application.OpenForms("PrintingDialog") IsNot Nothing Then Application.OpenForms("PrintingDialog").Close()
+            EndPreview()
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Mono's preview leaves its controller on the document and its hidden status form open, so Print
+    ''' would go nowhere and the program would not end.
+    ''' </summary>
+    Private Sub EndPreview()
+        PrintDocument1Pencarian.PrintController = New StandardPrintController
+        If Application.OpenForms("PrintingDialog") IsNot Nothing Then Application.OpenForms("PrintingDialog").Close()
     End Sub
 
     Private Sub PrintImage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles printDoc.PrintPage
@@ -429,9 +436,7 @@ Public Class UC_Pencarian
                 ' for the preview.
                 PrintPreviewDialog1Pencarian.Document = PrintDocument1Pencarian
                 PrintPreviewDialog1Pencarian.ShowDialog(Me)
-                ' Mono's preview leaves its controller on the document and its hidden status form open.
-                PrintDocument1Pencarian.PrintController = New StandardPrintController
-                If Application.OpenForms("PrintingDialog") IsNot Nothing Then Application.OpenForms("PrintingDialog").Close()
+                EndPreview()
             Else
                 PathSelected = ""
             End If
