@@ -112,8 +112,8 @@ Public Class menu_utama
     End Sub
 
     Private Sub cmd_Exit_Execute(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmd_Exit.Execute
-        ' Unlike log out, this closes Login instead of showing it; after this window, whose
-        ' disposal shows Login again.
+        ' Unlike log out, this closes Login instead of showing it, once this window's disposal
+        ' has shown Login again.
         Kosongkan()
         Me.Close()
         Login.Close()
